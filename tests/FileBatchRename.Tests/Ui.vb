@@ -9,6 +9,9 @@ Imports FileBatchRename
 ''' </summary>
 Module Ui
 
+    ' Where the program's UserAppDataPath & "\..\FBRUndo.txt" lies under test.runsettings.
+    ReadOnly UndoFile As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME") & "/FileBatchRename/FileBatchRename/FBRUndo.txt"
+
     Private ReadOnly Replies As New List(Of Tuple(Of String, String, Action(Of Form)))
 
     ''' <summary>
@@ -95,11 +98,33 @@ Module Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             f.Close()
         Next
-        Try
-            DeleteSetting(Application.ProductName)
-        Catch
-        End Try
-        File.Delete(Application.UserAppDataPath & "/../FBRUndo.txt")
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\VB and VBA Program Settings\FileBatchRename", False)
+        File.Delete(UndoFile)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks Add Files and, in Mono's file dialog, types the files' full paths, each in quotes, into
+    ''' its file name box, then clicks Open.
+    ''' </summary>
+    Sub AddFiles(ByVal main As frmMain, ByVal ParamArray paths() As String)
+        Reply("Open", "Open", Sub(f) f.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First().Text = """" & String.Join(""" """, paths) & """")
+        Act(AddressOf main.Command1.PerformClick)
+    End Sub
+
+    ''' <summary>
+    ''' Picks folder in Mono's folder dialog as a user does: opens My Computer, then each folder on
+    ''' the way down, and selects the last.
+    ''' </summary>
+    Sub PickFolder(ByVal dialog As Form, ByVal folder As String)
+        Dim tree As TreeView = Find(Of TreeView)(dialog)
+        Dim node As TreeNode = tree.Nodes(0)
+        node.Expand()
+        node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Tag.ToString() = "MyComputer://")
+        Do Until node.Tag.ToString() = folder
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Tag.ToString() = folder OrElse folder.StartsWith(n.Tag.ToString().TrimEnd("/"c) & "/"))
+        Loop
+        tree.SelectedNode = node
     End Sub
 
     ''' <summary>
