@@ -605,9 +605,10 @@ Friend Class frmMain
             For i = LBound(OpenFileDialog1.FileNames) To UBound(OpenFileDialog1.FileNames)
                 Dim itm As ListViewItem = ListView1.Items.Add(OpenFileDialog1.FileNames(i))
                 ' Each new row is previewed at once. The limit for unregistered copies is checked
-                ' after each add.
+                ' after each add, and the row past it is taken out again.
                 itm.SubItems.Add(NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text)))
                 If Not gblnProductID AndAlso ListView1.Items.Count > 100 Then
+                    itm.Remove()
                     MessageBox.Show("This demo program limits to 100 files. Please register to remove the limit. Thank you.", "Welcome to FileBatchRename", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit For
                 End If
@@ -716,6 +717,7 @@ Friend Class frmMain
                 Dim itm As ListViewItem = ListView1.Items.Add(foundFile)
                 itm.SubItems.Add(NewOnlyName(foundFile, itm.Index + DBInt(txtStep.Text)))
                 If Not gblnProductID AndAlso ListView1.Items.Count > 100 Then
+                    itm.Remove()
                     MessageBox.Show("This demo program limits to 100 files. Please register to remove the limit. Thank you.", "Welcome to FileBatchRename", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit For
                 End If
