@@ -452,8 +452,8 @@ Friend Class frmMain
         NumericUpDown2.Value = CInt(CStr(GetSetting(Application.ProductName, "UserData", "PaddingPortion", "1")))
 
         txtNameText.Text = GetSetting(Application.ProductName, "UserData", "txtNameText", "")
-        txtStart.Text = GetSetting(Application.ProductName, "UserData", "txtStart", CStr(1))
-        txtStep.Text = GetSetting(Application.ProductName, "UserData", "txtStep", CStr(1))
+        txtStart.Value = GetSetting(Application.ProductName, "UserData", "txtStart", CStr(1))
+        txtStep.Value = GetSetting(Application.ProductName, "UserData", "txtStep", CStr(1))
 
 
         SSTab1.SelectedIndex = 0

@@ -9,8 +9,9 @@ Imports FileBatchRename
 ''' </summary>
 Module Ui
 
-    ' Where the program's UserAppDataPath & "\..\FBRUndo.txt" lies under test.runsettings.
-    ReadOnly UndoFile As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME") & "/FileBatchRename/FileBatchRename/FBRUndo.txt"
+    ' The program's undo file. Under the test host, Application.UserAppDataPath is the same for the
+    ' program and the tests.
+    Public ReadOnly UndoFile As String = Application.UserAppDataPath & "/../FBRUndo.txt"
 
     Private ReadOnly Replies As New List(Of Tuple(Of String, String, Action(Of Form)))
 
@@ -35,7 +36,7 @@ Module Ui
         AddHandler t.Tick, Sub()
                                ticks += 1
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If Replies.Count > 0 AndAlso f.Visible AndAlso f.Text = Replies(0).Item1 Then
+                                   If Replies.Count > 0 AndAlso f.Modal AndAlso f.Text = Replies(0).Item1 Then
                                        Dim r = Replies(0)
                                        Replies.RemoveAt(0)
                                        ticks = 0
