@@ -261,6 +261,13 @@ Friend Class frmMain
                 strHTML = Dir()
             Loop
         Next intArr
+
+        ' Sub-directories, at any depth, are taken only after the listing above is done.
+        If CheckBox2.Checked Then
+            For Each strSubDir As String In IO.Directory.GetDirectories(htmlPath)
+                UpdateHtml(strSubDir, oldFileName, newFileName)
+            Next strSubDir
+        End If
     End Sub
 
     Private Sub WriteHistory(ByVal sourcePathName As String, ByVal targetPathName As String)

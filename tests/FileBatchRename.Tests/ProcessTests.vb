@@ -100,6 +100,28 @@ Public Class ProcessTests
         main.Close()
     End Sub
 
+    <Fact>
+    Public Sub UpdateHtmlTakesInSubDirectoriesOnlyWhenAsked()
+        Dim html As String = NewFolder()
+        Directory.CreateDirectory(html & "/sub/deeper")
+        File.WriteAllText(html & "/sub/deeper/page.htm", "a.txt b.txt" & vbLf)
+        main.CheckBox1.Checked = True
+        main.TextBox1.Text = html
+        main.TextBox3.Text = "*.htm"
+        main.CheckBox2.Checked = False
+        main.ListView1.Items(1).Selected = True
+        main.Command3.PerformClick()
+        Process()
+        Assert.Equal({"a.txt b.txt"}, File.ReadAllLines(html & "/sub/deeper/page.htm"))
+
+        main.CheckBox2.Checked = True
+        main.Command4.PerformClick()
+        AddFiles(main, folder & "/b.txt")
+        Process()
+        Assert.Equal({"a.txt B.TXT"}, File.ReadAllLines(html & "/sub/deeper/page.htm"))
+        main.Close()
+    End Sub
+
     ''' <summary>
     ''' The options, HTML settings and "Close when finish" as a user sees them.
     ''' </summary>
