@@ -623,7 +623,9 @@ Friend Class frmMain
 
             Next
         End If
-        DispButton()
+        ' The whole list is previewed again, since the numbers and their zero-fill width depend on
+        ' each row's position and the row count.
+        Preview()
     End Sub
 
     ''' <summary>
@@ -647,6 +649,7 @@ Friend Class frmMain
                 itm.Selected = True
             End If
         Next
+        Preview()
     End Sub
 
     Private Sub cmdDown_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDown.Click
@@ -668,6 +671,7 @@ Friend Class frmMain
                 itm.Selected = True
             End If
         Next
+        Preview()
     End Sub
 
     Private Sub Command3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
@@ -678,7 +682,7 @@ Friend Class frmMain
                 ListView1.Items.Item(i).Remove()
             End If
         Next
-        DispButton()
+        Preview()
     End Sub
 
     Private Sub DispButton()
@@ -731,7 +735,7 @@ Friend Class frmMain
 
             Next foundFile
         End If
-        DispButton()
+        Preview()
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged

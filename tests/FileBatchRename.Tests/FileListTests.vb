@@ -76,4 +76,25 @@ Public Class FileListTests
         main.Close()
     End Sub
 
+    <Fact>
+    Public Sub NumberedPreviewsFollowThePositionsAfterAddRemoveAndMove()
+        Dim folder As String = NewFolder("a.txt", "b.txt", "c.txt", "d.txt")
+        Dim main As frmMain = StartMain()
+        main.txtNameText.Text = "p"
+        main.txtStart.Value = 5
+        main.txtStep.Value = 2
+        main.cmbNumbers.SelectedIndex = 1
+        AddFiles(main, folder & "/a.txt", folder & "/b.txt", folder & "/c.txt", folder & "/d.txt")
+        Assert.Equal({"a.txt>p05.txt", "b.txt>p07.txt", "c.txt>p09.txt", "d.txt>p11.txt"}, Rows(main))
+        main.ListView1.Items(0).Selected = True
+        main.Command3.PerformClick()
+        Assert.Equal({"b.txt>p05.txt", "c.txt>p07.txt", "d.txt>p09.txt"}, Rows(main))
+        main.ListView1.Items(2).Selected = True
+        main.cmdUp.PerformClick()
+        Assert.Equal({"b.txt>p05.txt", "d.txt>p07.txt", "c.txt>p09.txt"}, Rows(main))
+        main.cmdDown.PerformClick()
+        Assert.Equal({"b.txt>p05.txt", "c.txt>p07.txt", "d.txt>p09.txt"}, Rows(main))
+        main.Close()
+    End Sub
+
 End Class
