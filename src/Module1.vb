@@ -39,11 +39,15 @@ Module Module1
         Return Format(intSum Mod 10000, "0000") = Mid(id, 13)
     End Function
 
+    ''' <summary>
+    ''' Closes every open form, so the program ends. The forms are disposed rather than closed, since
+    ''' frmMain's Closed handler would save the settings of a window that has not finished loading.
+    ''' </summary>
     Public Sub UnloadAllForms()
         Dim i As Integer
-        ' Closes from the end, since each closed form leaves Application.OpenForms.
+        ' Runs from the end, since each disposed form leaves Application.OpenForms.
         For i = Application.OpenForms.Count - 1 To 0 Step -1
-            Application.OpenForms(i).Close()
+            Application.OpenForms(i).Dispose()
         Next
     End Sub
 

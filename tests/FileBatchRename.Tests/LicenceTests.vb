@@ -22,6 +22,8 @@ Public Class LicenceTests
         Reply("Welcome to FileBatchRename", "Cancel")
         Act(AddressOf main.Show)
         Assert.True(main.IsDisposed)
+        ' The window never finished loading, so it saved none of its settings.
+        Assert.Equal("", GetSetting("FileBatchRename", "UserData", "txtStep"))
     End Sub
 
     <Fact>
