@@ -83,16 +83,23 @@ Public Class ProcessTests
         main.Close()
     End Sub
 
-    <Fact>
-    Public Sub UpdateHtmlChangesTheLinksToTheRenamedFilesAndKeepsABackup()
-        Dim html As String = NewFolder()
-        File.WriteAllText(html & "/page.htm", "<a href=""files/a.txt"">a</a>" & vbLf)
-        File.WriteAllText(html & "/page.txt", "files/a.txt" & vbLf)
+    ''' <summary>
+    ''' Turns on Update HTML for the .htm files of html and leaves only a.txt in the list.
+    ''' </summary>
+    Private Sub UpdateLinksIn(ByVal html As String)
         main.CheckBox1.Checked = True
         main.TextBox1.Text = html
         main.TextBox3.Text = "*.htm"
         main.ListView1.Items(1).Selected = True
         main.Command3.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub UpdateHtmlChangesTheLinksToTheRenamedFilesAndKeepsABackup()
+        Dim html As String = NewFolder()
+        File.WriteAllText(html & "/page.htm", "<a href=""files/a.txt"">a</a>" & vbLf)
+        File.WriteAllText(html & "/page.txt", "files/a.txt" & vbLf)
+        UpdateLinksIn(html)
         Process()
         Assert.Equal({"<a href=""files/A.TXT"">a</a>"}, File.ReadAllLines(html & "/page.htm"))
         Assert.Equal({"<a href=""files/a.txt"">a</a>"}, File.ReadAllLines(html & "/page.htm.FBRbak"))
@@ -105,12 +112,8 @@ Public Class ProcessTests
         Dim html As String = NewFolder()
         Directory.CreateDirectory(html & "/sub/deeper")
         File.WriteAllText(html & "/sub/deeper/page.htm", "a.txt b.txt" & vbLf)
-        main.CheckBox1.Checked = True
-        main.TextBox1.Text = html
-        main.TextBox3.Text = "*.htm"
+        UpdateLinksIn(html)
         main.CheckBox2.Checked = False
-        main.ListView1.Items(1).Selected = True
-        main.Command3.PerformClick()
         Process()
         Assert.Equal({"a.txt b.txt"}, File.ReadAllLines(html & "/sub/deeper/page.htm"))
 
