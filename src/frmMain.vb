@@ -214,7 +214,9 @@ Friend Class frmMain
                             linein = LineInput(oldFileNo)
                             ' Only the bare file names are swapped, in every occurrence and
                             ' without regard to case, so links with any path prefix are changed.
-                            linein = Replace(linein, OnlyFileName(oldFileName), OnlyFileName(newFileName), , -1, CompareMethod.Text)
+                            ' The name must stand whole, between a path separator, quote, "=",
+                            ' bracket or space, so "data.txt" or "a.txt.old" are not taken for "a.txt".
+                            linein = Regex.Replace(linein, "(?<=^|[\s/\\""'=(>])" & Regex.Escape(OnlyFileName(oldFileName)) & "(?=$|[\s""'?#)<>])", Function(m) OnlyFileName(newFileName), RegexOptions.IgnoreCase)
                         Catch exp As Exception
                             hasError = True
                             linein = "" 'line may be too long to read

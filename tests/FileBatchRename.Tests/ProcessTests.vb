@@ -97,12 +97,12 @@ Public Class ProcessTests
     <Fact>
     Public Sub UpdateHtmlChangesTheLinksToTheRenamedFilesAndKeepsABackup()
         Dim html As String = NewFolder()
-        File.WriteAllText(html & "/page.htm", "<a href=""files/a.txt"">a</a>" & vbLf)
+        File.WriteAllText(html & "/page.htm", "<a href=""files/a.txt"">a</a>" & vbLf & "<a href=""data.txt"">a.txt.old</a>" & vbLf)
         File.WriteAllText(html & "/page.txt", "files/a.txt" & vbLf)
         UpdateLinksIn(html)
         Process()
-        Assert.Equal({"<a href=""files/A.TXT"">a</a>"}, File.ReadAllLines(html & "/page.htm"))
-        Assert.Equal({"<a href=""files/a.txt"">a</a>"}, File.ReadAllLines(html & "/page.htm.FBRbak"))
+        Assert.Equal({"<a href=""files/A.TXT"">a</a>", "<a href=""data.txt"">a.txt.old</a>"}, File.ReadAllLines(html & "/page.htm"))
+        Assert.Equal({"<a href=""files/a.txt"">a</a>", "<a href=""data.txt"">a.txt.old</a>"}, File.ReadAllLines(html & "/page.htm.FBRbak"))
         Assert.Equal("files/a.txt" & vbLf, File.ReadAllText(html & "/page.txt"))
         main.Close()
     End Sub
