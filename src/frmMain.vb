@@ -166,13 +166,13 @@ Friend Class frmMain
         ' zero-fill to intLen, options 3 and 4 do not.
         Select Case cmbNumbers.SelectedIndex
             Case 1
-                filenameonlyName = CStr(txtNameText.Text) & VB6.Format(numbers, New String("0", intLen)) & "." & OnlyFileExt(filenameonlyName)
+                filenameonlyName = CStr(txtNameText.Text) & VB6.Format(numbers, New String("0", intLen)) & OnlyFileExt(filenameonlyName)
             Case 2
-                filenameonlyName = VB6.Format(numbers, New String("0", intLen)) & CStr(txtNameText.Text) & "." & OnlyFileExt(filenameonlyName)
+                filenameonlyName = VB6.Format(numbers, New String("0", intLen)) & CStr(txtNameText.Text) & OnlyFileExt(filenameonlyName)
             Case 3
-                filenameonlyName = CStr(txtNameText.Text) & CStr(numbers) & "." & OnlyFileExt(filenameonlyName)
+                filenameonlyName = CStr(txtNameText.Text) & CStr(numbers) & OnlyFileExt(filenameonlyName)
             Case 4
-                filenameonlyName = CStr(numbers) & CStr(txtNameText.Text) & "." & OnlyFileExt(filenameonlyName)
+                filenameonlyName = CStr(numbers) & CStr(txtNameText.Text) & OnlyFileExt(filenameonlyName)
         End Select
 
         ' For "Add to end" the text goes after the extension, since the name here still includes
@@ -527,10 +527,11 @@ Friend Class frmMain
     End Sub
 
     ''' <summary>
-    ''' With no dot, InStrRev returns 0 and the whole string comes back as the extension.
+    ''' The extension with its dot, or "" when the name has no dot.
     ''' </summary>
     Private Function OnlyFileExt(ByRef strIn As String) As String
-        Return Mid(strIn, InStrRev(strIn, ".", , CompareMethod.Text) + 1)
+        If InStrRev(strIn, ".", , CompareMethod.Text) = 0 Then Return ""
+        Return Mid(strIn, InStrRev(strIn, ".", , CompareMethod.Text))
     End Function
 
     ''' <summary>
