@@ -616,7 +616,7 @@ Friend Class frmMain
                 Dim itm As ListViewItem = ListView1.Items.Add(OpenFileDialog1.FileNames(i))
                 ' Each new row is previewed at once. The limit for unregistered copies is checked
                 ' after each add, and the row past it is taken out again.
-                itm.SubItems.Add(NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text)))
+                itm.SubItems.Add(NewOnlyName(itm.Text, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text)))
                 If Not gblnProductID AndAlso ListView1.Items.Count > 100 Then
                     itm.Remove()
                     MessageBox.Show("This demo program limits to 100 files. Please register to remove the limit. Thank you.", "Welcome to FileBatchRename", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -644,11 +644,11 @@ Friend Class frmMain
                 newText = ListView1.Items(i).Text
                 itm = ListView1.Items(i)
                 itm.Text = ListView1.Items(i - 1).Text
-                itm.SubItems(1).Text = NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text))
+                itm.SubItems(1).Text = NewOnlyName(itm.Text, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text))
                 itm.Selected = False
                 itm = ListView1.Items(i - 1)
                 itm.Text = newText
-                itm.SubItems(1).Text = NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text))
+                itm.SubItems(1).Text = NewOnlyName(itm.Text, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text))
                 itm.Selected = True
             End If
         Next
@@ -667,10 +667,10 @@ Friend Class frmMain
                 ListView1.Items(i + 1).Text = ListView1.Items(i).Text
                 ListView1.Items(i).Text = newText
                 itm = ListView1.Items(i)
-                itm.SubItems(1).Text = NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text))
+                itm.SubItems(1).Text = NewOnlyName(itm.Text, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text))
                 itm.Selected = False
                 itm = ListView1.Items(i + 1)
-                itm.SubItems(1).Text = NewOnlyName(itm.Text, itm.Index + DBInt(txtStep.Text))
+                itm.SubItems(1).Text = NewOnlyName(itm.Text, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text))
                 itm.Selected = True
             End If
         Next
@@ -729,7 +729,7 @@ Friend Class frmMain
             For Each foundFile As String In IO.Directory.GetFiles(FolderBrowserDialog1.SelectedPath)
 
                 Dim itm As ListViewItem = ListView1.Items.Add(foundFile)
-                itm.SubItems.Add(NewOnlyName(foundFile, itm.Index + DBInt(txtStep.Text)))
+                itm.SubItems.Add(NewOnlyName(foundFile, DBInt(txtStart.Text) + itm.Index * DBInt(txtStep.Text)))
                 If Not gblnProductID AndAlso ListView1.Items.Count > 100 Then
                     itm.Remove()
                     MessageBox.Show("This demo program limits to 100 files. Please register to remove the limit. Thank you.", "Welcome to FileBatchRename", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
