@@ -214,8 +214,9 @@ Friend Class frmMain
                             linein = LineInput(oldFileNo)
                             ' Only the bare file names are swapped, in every occurrence and
                             ' without regard to case, so links with any path prefix are changed.
-                            ' The name must stand whole, between a path separator, quote, "=",
-                            ' bracket or space, so "data.txt" or "a.txt.old" are not taken for "a.txt".
+                            ' The name must stand whole: after a path separator, quote, "=", "(",
+                            ' ">" or space, and before a quote, "?", "#", ")", "<", ">" or space, so
+                            ' "data.txt" or "a.txt.old" are not taken for "a.txt".
                             linein = Regex.Replace(linein, "(?<=^|[\s/\\""'=(>])" & Regex.Escape(OnlyFileName(oldFileName)) & "(?=$|[\s""'?#)<>])", Function(m) OnlyFileName(newFileName), RegexOptions.IgnoreCase)
                         Catch exp As Exception
                             hasError = True
