@@ -531,8 +531,10 @@ Friend Class frmMain
     ''' The extension with its dot, or "" when the name has no dot.
     ''' </summary>
     Private Function OnlyFileExt(ByRef strIn As String) As String
-        If InStrRev(strIn, ".", , CompareMethod.Text) = 0 Then Return ""
-        Return Mid(strIn, InStrRev(strIn, ".", , CompareMethod.Text))
+        Dim i As Integer
+        i = InStrRev(strIn, ".", , CompareMethod.Text)
+        If i = 0 Then Return ""
+        Return Mid(strIn, i)
     End Function
 
     ''' <summary>
