@@ -285,16 +285,16 @@ Friend Class frmMain
         If Not IO.Directory.Exists(Application.UserAppDataPath) Then IO.Directory.CreateDirectory(Application.UserAppDataPath)
 
         Dim historyFile As System.IO.FileStream
-        Dim histoyWriter As System.IO.StreamWriter
+        Dim historyWriter As System.IO.StreamWriter
         Dim lineOut As String
         Try
             historyFile = New FileStream(undoFilePath, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
-            histoyWriter = New StreamWriter(historyFile)
+            historyWriter = New StreamWriter(historyFile)
             ' One line per rename, as "source|target". "|" cannot occur in a Windows path, so Undo
             ' can split on it.
             lineOut = CStr(sourcePathName) + "|" + CStr(targetPathName)
-            histoyWriter.WriteLine(lineOut)
-            histoyWriter.Close()
+            historyWriter.WriteLine(lineOut)
+            historyWriter.Close()
             btnUndo.Enabled = True
         Catch exp As Exception
             MsgBox("Unable to write history file", MsgBoxStyle.Critical)
@@ -762,7 +762,7 @@ Friend Class frmMain
 
             Dim undoFilePath As String
             Dim historyFile As System.IO.FileStream
-            Dim histoyReader As System.IO.StreamReader
+            Dim historyReader As System.IO.StreamReader
             Dim lineIn As String
             Dim totalLine As Integer
             Dim linesplit() As String
@@ -770,19 +770,19 @@ Friend Class frmMain
             undoFilePath = Application.UserAppDataPath & "\..\FBRUndo.txt"
 
             historyFile = New FileStream(undoFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            histoyReader = New StreamReader(historyFile)
+            historyReader = New StreamReader(historyFile)
 
             totalLine = 0
             ' Lines are counted first so the prompt can show the total. The stream is then rewound
             ' to read them again.
-            While histoyReader.ReadLine() IsNot Nothing
+            While historyReader.ReadLine() IsNot Nothing
                 totalLine = totalLine + 1
             End While
             If MessageBox.Show("This will rename " & totalLine.ToString() & " file(s). Do you want to continue?", "Undo", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 ListView1.Items.Clear()
                 historyFile.Seek(0, SeekOrigin.Begin)
                 Do
-                    lineIn = histoyReader.ReadLine()
+                    lineIn = historyReader.ReadLine()
                     linesplit = Split(lineIn, "|")
                     ' The final ReadLine returns Nothing, which splits into a single empty element
                     ' and is skipped here.
@@ -799,14 +799,14 @@ Friend Class frmMain
                         End Try
                     End If
                 Loop Until lineIn Is Nothing
-                histoyReader.Close()
+                historyReader.Close()
                 MessageBox.Show("Undo completed.", "Undo", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The undo file is deleted even when some moves failed.
                 IO.File.Delete(undoFilePath)
                 btnUndo.Enabled = False
                 Preview() 'update the renamed display to original - as if the file has been just selected
             Else
-                histoyReader.Close()
+                historyReader.Close()
             End If
         Else
             MsgBox("FBRUndo.txt not found.", MsgBoxStyle.Exclamation)
