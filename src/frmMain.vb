@@ -123,7 +123,6 @@ Friend Class frmMain
     Private Function NewOnlyName(ByVal filenamein As String, ByVal numbers As Decimal) As String
         Dim filenameonlyName As String
         Dim intLen As Integer
-        Dim rtstring As String
         Dim ipos As Integer
         filenameonlyName = OnlyFileName(filenamein)
 
@@ -311,11 +310,10 @@ Friend Class frmMain
         If gblnIgnoreEvent Then Exit Sub
         gblnIgnoreEvent = True
         Dim numbers As Decimal
-        Dim filenameSrc, filenameDest As String
+        Dim filenameDest As String
         Dim i As Integer
         numbers = txtStart.Value
         For i = 0 To ListView1.Items.Count - 1
-            filenameSrc = ListView1.Items.Item(i).Text
             filenameDest = NewOnlyName(ListView1.Items.Item(i).Text, numbers)
             ListView1.Items.Item(i).SubItems(1).Text = filenameDest
             numbers = numbers + txtStep.Value
