@@ -73,7 +73,7 @@ Friend Class frmMain
     Private Function MyPad(ByVal strIn As String, ByVal strPad As String, ByVal intLen As Integer, ByVal intPortion As Integer, ByVal Lead As Integer) As String
         Dim intLen1 As Integer
         Dim i, intSP, intDotPos, intLenPortion As Integer
-        Dim strPlain, strHead, strTail, strPart As String
+        Dim strHead, strTail, strPart As String
 
         intSP = 0
         intDotPos = -1
@@ -111,8 +111,7 @@ Friend Class frmMain
             End If
         Next
 
-        strPlain = strHead & strPart & strTail
-        MyPad = strPlain
+        Return strHead & strPart & strTail
     End Function
 
     ''' <summary>
@@ -285,19 +284,16 @@ Friend Class frmMain
 
         Dim historyFile As System.IO.FileStream
         Dim historyWriter As System.IO.StreamWriter
-        Dim lineOut As String
         Try
             historyFile = New FileStream(undoFilePath, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
             historyWriter = New StreamWriter(historyFile)
             ' One line per rename, as "source|target". "|" cannot occur in a Windows path, so Undo
             ' can split on it.
-            lineOut = CStr(sourcePathName) + "|" + CStr(targetPathName)
-            historyWriter.WriteLine(lineOut)
+            historyWriter.WriteLine(sourcePathName + "|" + targetPathName)
             historyWriter.Close()
             btnUndo.Enabled = True
         Catch exp As Exception
             MsgBox("Unable to write history file", MsgBoxStyle.Critical)
-        Finally
         End Try
 
     End Sub
