@@ -135,7 +135,7 @@ Friend Class frmMain
                 ' so the part before the last match is joined back from StrLeft.
                 ipos = InStrRev(filenameonlyName, txtReplace.Text, -1, CompareMethod.Text)
                 If ipos > 0 Then
-                    filenameonlyName = Module1.StrLeft(filenameonlyName, ipos - 1) + Replace(filenameonlyName, txtReplace.Text, txtWith.Text, InStrRev(filenameonlyName, txtReplace.Text, -1, CompareMethod.Text), 1, CompareMethod.Text)
+                    filenameonlyName = Module1.StrLeft(filenameonlyName, ipos - 1) + Replace(filenameonlyName, txtReplace.Text, txtWith.Text, ipos, 1, CompareMethod.Text)
                 End If
         End Select
 
