@@ -157,20 +157,20 @@ Friend Class frmMain
         ' bound on the largest number in the list. Example: start 1, step 1 and 100 items give
         ' 101, so 3 digits and "001".
         If cmbNumbers.SelectedIndex <> 0 Then
-            intLen = Len(CStr(Val(CStr(txtStart.Text)) + Val(CStr(txtStep.Text)) * CDbl(ListView1.Items.Count)))
+            intLen = Len(CStr(Val(txtStart.Text) + Val(txtStep.Text) * ListView1.Items.Count))
         End If
 
         ' Numbering discards the current name and keeps only its extension. Options 1 and 2
         ' zero-fill to intLen, options 3 and 4 do not.
         Select Case cmbNumbers.SelectedIndex
             Case 1
-                filenameonlyName = CStr(txtNameText.Text) & VB6.Format(numbers, New String("0", intLen)) & OnlyFileExt(filenameonlyName)
+                filenameonlyName = txtNameText.Text & VB6.Format(numbers, New String("0", intLen)) & OnlyFileExt(filenameonlyName)
             Case 2
-                filenameonlyName = VB6.Format(numbers, New String("0", intLen)) & CStr(txtNameText.Text) & OnlyFileExt(filenameonlyName)
+                filenameonlyName = VB6.Format(numbers, New String("0", intLen)) & txtNameText.Text & OnlyFileExt(filenameonlyName)
             Case 3
-                filenameonlyName = CStr(txtNameText.Text) & CStr(numbers) & OnlyFileExt(filenameonlyName)
+                filenameonlyName = txtNameText.Text & CStr(numbers) & OnlyFileExt(filenameonlyName)
             Case 4
-                filenameonlyName = CStr(numbers) & CStr(txtNameText.Text) & OnlyFileExt(filenameonlyName)
+                filenameonlyName = CStr(numbers) & txtNameText.Text & OnlyFileExt(filenameonlyName)
         End Select
 
         ' For "Add to end" the text goes after the extension, since the name here still includes
@@ -409,8 +409,8 @@ Friend Class frmMain
         Me.Text = "Mirara " & Application.ProductName
 
         ' Position is stored in twips and converted to pixels, with 1000 twips as the default.
-        Me.Left = CInt(VB6.TwipsToPixelsX(CSng(GetSetting(Application.ProductName, "Settings", "MainLeft", CStr(1000)))))
-        Me.Top = CInt(VB6.TwipsToPixelsY(CSng(GetSetting(Application.ProductName, "Settings", "MainTop", CStr(1000)))))
+        Me.Left = CInt(VB6.TwipsToPixelsX(CSng(GetSetting(Application.ProductName, "Settings", "MainLeft", "1000"))))
+        Me.Top = CInt(VB6.TwipsToPixelsY(CSng(GetSetting(Application.ProductName, "Settings", "MainTop", "1000"))))
         ' Flags are saved as "-1" or "0", so anything other than "0" reads as checked.
         Check1.Checked = GetSetting(Application.ProductName, "Settings", "Close", "0") <> "0"
         CheckBox1.Checked = GetSetting(Application.ProductName, "UserData", "UpdateHTML", "0") <> "0"
@@ -452,12 +452,12 @@ Friend Class frmMain
         ComboBox1.Items.Add("Add padding to then end")
         ComboBox1.SelectedIndex = GetSetting(Application.ProductName, "UserData", "PaddingIndex", "0")
         TextBox2.Text = GetSetting(Application.ProductName, "UserData", "PaddingString", "")
-        NumericUpDown1.Value = CInt(CStr(GetSetting(Application.ProductName, "UserData", "PaddingLength", "0")))
-        NumericUpDown2.Value = CInt(CStr(GetSetting(Application.ProductName, "UserData", "PaddingPortion", "1")))
+        NumericUpDown1.Value = CInt(GetSetting(Application.ProductName, "UserData", "PaddingLength", "0"))
+        NumericUpDown2.Value = CInt(GetSetting(Application.ProductName, "UserData", "PaddingPortion", "1"))
 
         txtNameText.Text = GetSetting(Application.ProductName, "UserData", "txtNameText", "")
-        txtStart.Value = GetSetting(Application.ProductName, "UserData", "txtStart", CStr(1))
-        txtStep.Value = GetSetting(Application.ProductName, "UserData", "txtStep", CStr(1))
+        txtStart.Value = GetSetting(Application.ProductName, "UserData", "txtStart", "1")
+        txtStep.Value = GetSetting(Application.ProductName, "UserData", "txtStep", "1")
 
 
         SSTab1.SelectedIndex = 0
@@ -498,11 +498,11 @@ Friend Class frmMain
             SaveSetting(Application.ProductName, "Settings", "MainLeft", CStr(VB6.PixelsToTwipsX(Me.Left)))
             SaveSetting(Application.ProductName, "Settings", "MainTop", CStr(VB6.PixelsToTwipsY(Me.Top)))
         End If
-        SaveSetting(Application.ProductName, "Settings", "Close", CStr(IIf(Check1.Checked, "-1", "0")).ToString)
+        SaveSetting(Application.ProductName, "Settings", "Close", CStr(IIf(Check1.Checked, "-1", "0")))
         SaveSetting(Application.ProductName, "UserData", "HTMLPath", TextBox1.Text)
         SaveSetting(Application.ProductName, "UserData", "HTMLFiles", TextBox3.Text)
-        SaveSetting(Application.ProductName, "UserData", "HTMLSubDir", CStr(IIf(CheckBox2.Checked, "-1", "0")).ToString)
-        SaveSetting(Application.ProductName, "UserData", "UpdateHTML", CStr(IIf(CheckBox1.Checked, "-1", "0")).ToString)
+        SaveSetting(Application.ProductName, "UserData", "HTMLSubDir", CStr(IIf(CheckBox2.Checked, "-1", "0")))
+        SaveSetting(Application.ProductName, "UserData", "UpdateHTML", CStr(IIf(CheckBox1.Checked, "-1", "0")))
 
         SaveSetting(Application.ProductName, "UserData", "txtReplace", txtReplace.Text)
         SaveSetting(Application.ProductName, "UserData", "txtWith", txtWith.Text)
