@@ -5,10 +5,6 @@ Module Module1
     Public gblnProductID As Boolean
     Public gblnAgree As Boolean
 
-    Public Function StrLeft(ByVal s As String, ByVal n As Integer) As String
-        Return Left(s, n)
-    End Function
-
     ''' <summary>
     ''' The whole number in a value such as a text box's Text, 0 where it is empty or no number.
     ''' </summary>

@@ -132,10 +132,10 @@ Friend Class frmMain
                 filenameonlyName = Replace(filenameonlyName, txtReplace.Text, txtWith.Text, , 1, CompareMethod.Text)
             Case 3
                 ' Replace with a start position returns only the text from that position onward,
-                ' so the part before the last match is joined back from StrLeft.
+                ' so the part before the last match is joined back from Left.
                 ipos = InStrRev(filenameonlyName, txtReplace.Text, -1, CompareMethod.Text)
                 If ipos > 0 Then
-                    filenameonlyName = Module1.StrLeft(filenameonlyName, ipos - 1) + Replace(filenameonlyName, txtReplace.Text, txtWith.Text, ipos, 1, CompareMethod.Text)
+                    filenameonlyName = Microsoft.VisualBasic.Left(filenameonlyName, ipos - 1) + Replace(filenameonlyName, txtReplace.Text, txtWith.Text, ipos, 1, CompareMethod.Text)
                 End If
         End Select
 
